@@ -1,4 +1,8 @@
 Public Class frmnew
+    ' The bolt count, equal to the item count of lstX and lstY.
+    Private nB As Integer
+    ' True while the row taken by btnEdit waits for btnAdd to overwrite it.
+    Private Edit As Boolean
 
     Private Sub btnAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAdd.Click
         Try

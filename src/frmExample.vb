@@ -1,0 +1,3 @@
+Public Class frmExample
+
+End Class
