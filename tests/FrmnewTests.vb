@@ -199,10 +199,10 @@ Public Class FrmnewTests
     Public Sub HelpAndScope_ShowTheirTextsAndThePictureFromTheResources()
         Using frm = Shown()
             Dim resources As New ComponentResourceManager(GetType(frmnew))
-            Assert.Contains("ثبت", resources.GetString("TextBox1.Text"))
-            Assert.Contains("Mx", resources.GetString("TextBox2.Text"))
             Assert.Contains("ثبت", frm.TextBox1.Text)
+            Assert.Equal(resources.GetString("TextBox1.Text"), frm.TextBox1.Text)
             Assert.Contains("Mx", frm.TextBox2.Text)
+            Assert.Equal(resources.GetString("TextBox2.Text"), frm.TextBox2.Text)
             Assert.Equal(New Size(304, 251), frm.PictureBox1.Image.Size)
         End Using
     End Sub
