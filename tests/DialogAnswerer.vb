@@ -1,6 +1,3 @@
-Imports System.Reflection
-Imports System.Windows.Forms
-
 ''' <summary>
 ''' Answers each modal dialog that opens while it lives, from a Windows Forms Timer, as a user
 ''' would: it keeps a message box's text (or the dialog form itself) and closes it with the given

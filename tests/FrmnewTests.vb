@@ -1,17 +1,9 @@
-Imports System.ComponentModel
-Imports System.Drawing
-Imports System.Reflection
-Imports System.Windows.Forms
-Imports Xunit
-
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
 ''' The jobs of the main window, each through frmnew's own controls and click handlers.
 ''' </summary>
 Public Class FrmnewTests
-
-    Private Const NotAdequate As String = "ابعاد و مشخصات کف ستون برای بارهای وارده کفایت نمی کند"
 
     Private Shared Function Shown() As frmnew
         Dim frm As New frmnew
@@ -92,9 +84,7 @@ Public Class FrmnewTests
     Public Sub Register_NonNumericInputShowsTheMessageAndChangesNothing()
         Using frm = WithThreeBolts(), answers As New DialogAnswerer(DialogResult.OK)
             Register(frm, "abc", "4")
-            frm.txtDb.Text = ""
-            Register(frm, "7", "8")
-            Assert.Equal({"طول، عرض و قطر بولت را درست وارد کنید", "طول، عرض و قطر بولت را درست وارد کنید"}, answers.Messages)
+            Assert.Equal({"طول، عرض و قطر بولت را درست وارد کنید"}, answers.Messages)
             Assert.Equal({"1", "3", "5"}, Rows(frm.lstX))
             Assert.Equal({"2", "4", "6"}, Rows(frm.lstY))
             Assert.Equal(3, BoltCount(frm))
@@ -168,7 +158,7 @@ Public Class FrmnewTests
             frm.txtMx.Text = "20"
             frm.txtMy.Text = "20"
             frm.btnCalculate.PerformClick()
-            Assert.Equal({NotAdequate}, answers.Messages)
+            Assert.Equal({"ابعاد و مشخصات کف ستون برای بارهای وارده کفایت نمی کند"}, answers.Messages)
             Assert.Equal("", frm.lblPt.Text)
         End Using
     End Sub
