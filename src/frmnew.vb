@@ -92,8 +92,13 @@ Public Class frmnew
         lblPt.Text = ""
         Cnt = 0
         ' A parse check of all eight boxes before any of them is used.
-        tempdim = CDbl(txtHeight.Text) + CDbl(txtWidth.Text) + CDbl(txtFu.Text) + CDbl(txtFc.Text) + CDbl(txtArea.Text) + CDbl(txtMx.Text) + _
-            CDbl(txtMy.Text) + CDbl(txtV.Text)
+        Try
+            tempdim = CDbl(txtHeight.Text) + CDbl(txtWidth.Text) + CDbl(txtFu.Text) + CDbl(txtFc.Text) + CDbl(txtArea.Text) + CDbl(txtMx.Text) + _
+                CDbl(txtMy.Text) + CDbl(txtV.Text)
+        Catch ex As Exception
+            MsgBox("ابعاد و مشخصات کف ستون و بارهای وارده را درست وارد کنید")
+            Exit Sub
+        End Try
         Drr = txtWidth.Text
         Dur = txtHeight.Text
         Fc = txtFc.Text
@@ -109,6 +114,10 @@ Public Class frmnew
             MsgBox("قطر بولت را درست وارد کنید")
             Exit Sub
         End Try
+        If nB = 0 Then
+            MsgBox("حداقل یک بولت ثبت کنید")
+            Exit Sub
+        End If
         ' ts is the truncated ratio 210000/db2 and turns concrete stress into bolt stress in Pb.
         ' Fc=250 gives db2=25000 and ts=8.
         db2 = 5000 * (Fc / 10) ^ 0.5

@@ -35,21 +35,26 @@ Public Class FrmnewTests
         Return frm
     End Function
 
-    ''' <summary>The worked example of frmExample: a 50x50 plate with four bolts.</summary>
-    Private Shared Sub EnterExample(frm As frmnew)
+    ''' <summary>The plate, Db and loads of the worked example of frmExample: a 50x50 plate.</summary>
+    Private Shared Sub EnterPlateAndLoads(frm As frmnew)
         frm.txtWidth.Text = "50"
         frm.txtHeight.Text = "50"
         frm.txtFu.Text = "4000"
         frm.txtFc.Text = "250"
         frm.txtArea.Text = "2500"
         frm.txtDb.Text = "2"
+        frm.txtMx.Text = "2"
+        frm.txtMy.Text = "1"
+        frm.txtV.Text = "1"
+    End Sub
+
+    ''' <summary>The worked example of frmExample: the plate and loads with four bolts.</summary>
+    Private Shared Sub EnterExample(frm As frmnew)
+        EnterPlateAndLoads(frm)
         Register(frm, "-20", "20")
         Register(frm, "20", "20")
         Register(frm, "20", "-20")
         Register(frm, "-20", "-20")
-        frm.txtMx.Text = "2"
-        frm.txtMy.Text = "1"
-        frm.txtV.Text = "1"
     End Sub
 
     <Fact>
@@ -164,13 +169,21 @@ Public Class FrmnewTests
     End Sub
 
     <Fact>
-    Public Sub Calculate_EmptyDbAsksForTheBoltDiameter()
+    Public Sub Calculate_MissingInputAsksForItAndShowsNoResult()
         Using frm = Shown(), answers As New DialogAnswerer(DialogResult.OK)
-            EnterExample(frm)
+            EnterPlateAndLoads(frm)
+            frm.btnCalculate.PerformClick()
+            Register(frm, "-20", "20")
+            frm.txtWidth.Text = ""
+            frm.btnCalculate.PerformClick()
+            frm.txtWidth.Text = "50"
             frm.txtDb.Text = ""
             frm.btnCalculate.PerformClick()
-            Assert.Equal({"قطر بولت را درست وارد کنید"}, answers.Messages)
+            Assert.Equal({"حداقل یک بولت ثبت کنید",
+                          "ابعاد و مشخصات کف ستون و بارهای وارده را درست وارد کنید",
+                          "قطر بولت را درست وارد کنید"}, answers.Messages)
             Assert.Equal("", frm.lblPc.Text)
+            Assert.Equal("", frm.lblPt.Text)
         End Using
     End Sub
 
