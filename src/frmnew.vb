@@ -131,11 +131,12 @@ Public Class frmnew
         Else
             CurrentArea = 0.6 * Fc
         End If
-        ' MAX scales the equilibrium tolerance: MAX/10 in cases 1-4 and MAX/15 for bolts alone.
-        If Mx > My Then
-            MAX = Mx
+        ' MAX, the larger moment's size, scales the equilibrium tolerance: MAX/10 in cases 1-4 and
+        ' MAX/15 for bolts alone.
+        If Math.Abs(Mx) > Math.Abs(My) Then
+            MAX = Math.Abs(Mx)
         Else
-            MAX = My
+            MAX = Math.Abs(My)
         End If
         C = (db ^ 2 / 4) * Math.PI
         ' All bolts share the shear equally. Allowable tension drops by 1.4 times that shear
