@@ -44,7 +44,7 @@ Public Class frmnew
 
     Private Sub lstx_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstX.SelectedIndexChanged
         lstY.SelectedIndex = lstX.SelectedIndex
-        btnDel.Enabled = True
+        btnDel.Enabled = Not Edit
         btnEdit.Enabled = True
     End Sub
 
