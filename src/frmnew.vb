@@ -34,7 +34,7 @@ Public Class frmnew
 
     End Sub
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmnew_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         btnDel.Enabled = False
         btnEdit.Enabled = False
         ' lstY cannot be clicked, so selection comes only from lstX, which keeps both lists on the
@@ -42,7 +42,7 @@ Public Class frmnew
         lstY.Enabled = False
     End Sub
 
-    Private Sub lstx_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstX.SelectedIndexChanged
+    Private Sub lstX_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstX.SelectedIndexChanged
         lstY.SelectedIndex = lstX.SelectedIndex
         btnDel.Enabled = Not Edit
         btnEdit.Enabled = True
