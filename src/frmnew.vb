@@ -75,7 +75,7 @@ Public Class frmnew
     ''' to lblPt when bolt tension governs.
     ''' </summary>
     Private Sub btnCalculate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCalculate.Click
-        Dim db, Drr, Dur, Fu, Fc, area, Mx, My, V, CurrentArea, MAX, C, sb2, sbT, tempdim, db2, ts, Rbar, P, yrr, TBFC, i As Double
+        Dim db, PlateWidth, PlateHeight, Fu, Fc, area, Mx, My, V, CurrentArea, MAX, C, sb2, sbT, tempdim, db2, ts, Rbar, P, yrr, TBFC, i As Double
         Dim xbar, ybar, Pb, MSbc, P1, M1c, M2c, a As Double
         Dim TBCM, TLCM, TRCM, TACM, TBCT, TBCC, TLCT, TLCC, TRCT, TRCC, TACT, TACC As Double
         Dim s1, s2, s3, s4, Nc1, Nc2, Mxc1, Mxc2, Myc1, Myc2, Ntot As Double
@@ -99,8 +99,8 @@ Public Class frmnew
             MsgBox("ابعاد و مشخصات کف ستون و بارهای وارده را درست وارد کنید")
             Exit Sub
         End Try
-        Drr = txtWidth.Text
-        Dur = txtHeight.Text
+        PlateWidth = txtWidth.Text
+        PlateHeight = txtHeight.Text
         Fc = txtFc.Text
         Fu = txtFu.Text
         ' ton.m times 100000 gives kg.cm and ton times 1000 gives kg, matching the cm and kg/cm2
@@ -126,8 +126,8 @@ Public Class frmnew
         ' Allowable bearing is 0.3*sqrt(area/plate area)*Fc, capped at 0.6*Fc. An area four times
         ' the plate reaches the cap; equal areas with Fc=250 give 75. Only the uncapped branch is
         ' truncated.
-        If 0.3 * (area / (Drr * Dur)) ^ 0.5 < 0.6 Then
-            CurrentArea = Int(0.3 * (area / (Drr * Dur)) ^ 0.5 * Fc)
+        If 0.3 * (area / (PlateWidth * PlateHeight)) ^ 0.5 < 0.6 Then
+            CurrentArea = Int(0.3 * (area / (PlateWidth * PlateHeight)) ^ 0.5 * Fc)
         Else
             CurrentArea = 0.6 * Fc
         End If
@@ -166,17 +166,17 @@ Public Class frmnew
         ' Whole-plate compression: P is the axial force at which the linear stress peaks at the
         ' allowable bearing. It is reported as concrete-governed when the shifted neutral-axis
         ' distance yrr falls beyond the plate edge.
-        Rbar = (Dur / Drr) ^ 2 * (My / Mx)
-        P = Drr * Dur * (TBFC - 6 * Math.Abs(Mx) / (Drr * (Dur ^ 2)) - 6 * Math.Abs(My) / (Dur * (Drr ^ 2)))
-        yrr = P * Dur ^ 2 / (12 * Mx)
-        If (yrr - (Rbar * Drr / 2)) > Dur / 2 Then
+        Rbar = (PlateHeight / PlateWidth) ^ 2 * (My / Mx)
+        P = PlateWidth * PlateHeight * (TBFC - 6 * Math.Abs(Mx) / (PlateWidth * (PlateHeight ^ 2)) - 6 * Math.Abs(My) / (PlateHeight * (PlateWidth ^ 2)))
+        yrr = P * PlateHeight ^ 2 / (12 * Mx)
+        If (yrr - (Rbar * PlateWidth / 2)) > PlateHeight / 2 Then
             lblPc.Text = CInt(P)
             sc = "C"
         End If
         ' Case 1: trial lines with intercepts y and x, about 100 steps each way, so roughly 10^4
         ' trials, each looping over nB bolts.
-        For y As Double = 1 To (Drr - 1) Step (Drr / 100)
-            For x As Double = 1 To (Dur - 1) Step (Dur / 100)
+        For y As Double = 1 To (PlateWidth - 1) Step (PlateWidth / 100)
+            For x As Double = 1 To (PlateHeight - 1) Step (PlateHeight / 100)
                 TBCT = 0
                 TBCC = 0
                 Mxc1 = 0
@@ -184,14 +184,14 @@ Public Class frmnew
                 Myc1 = 0
                 Myc2 = 0
                 Ntot = 0
-                ybar = Math.Abs(y * x - y * Dur - x * Drr)
-                xbar = Math.Abs(y * By(1) - x * BX(1) - (y * Dur + Drr * x) / 2 + y * x)
+                ybar = Math.Abs(y * x - y * PlateHeight - x * PlateWidth)
+                xbar = Math.Abs(y * By(1) - x * BX(1) - (y * PlateHeight + PlateWidth * x) / 2 + y * x)
                 TBCM = CurrentArea
                 ' The bolt 1 force follows from the concrete stress through ts. If it exceeds bolt
                 ' capacity and bolt 1 passes the side test, the bolt governs and the concrete peak
                 ' is scaled down to match.
                 Pb = ts * C * TBCM * (xbar / ybar)
-                If ((x / y) * BX(1) - x + (Drr * x + y * Dur) / (2 * y)) < By(1) And Pb > C * sbT Then
+                If ((x / y) * BX(1) - x + (PlateWidth * x + y * PlateHeight) / (2 * y)) < By(1) And Pb > C * sbT Then
                     Pb = sbT * C
                     TBCM = (ybar / xbar) * Pb / (ts * C)
                 End If
@@ -203,10 +203,10 @@ Public Class frmnew
                     ' Only bolts on one side of the trial line carry force, in proportion to their
                     ' distance from it relative to bolt 1, which carries Pb. When bolt 1 lies on
                     ' the line, a is zero and the bolt is skipped rather than divided by zero.
-                    If Not (BX(n) > y / x * By(n) + y - (Drr * x + y * Dur) / (2 * x)) Then
-                        a = y * By(1) / x + y - (Drr * x + y * Dur) / (2 * x) - BX(1)
+                    If Not (BX(n) > y / x * By(n) + y - (PlateWidth * x + y * PlateHeight) / (2 * x)) Then
+                        a = y * By(1) / x + y - (PlateWidth * x + y * PlateHeight) / (2 * x) - BX(1)
                         If Not a = 0 Then
-                            MSbc = Pb * (y * By(n) / x + y - (Drr * x + y * Dur) / (2 * x) - BX(n)) / a
+                            MSbc = Pb * (y * By(n) / x + y - (PlateWidth * x + y * PlateHeight) / (2 * x) - BX(n)) / a
                         Else
                             GoTo 5
                         End If
@@ -217,16 +217,16 @@ Public Class frmnew
                     End If
 5:
                 Next n
-                s1 = TBCM * y * (Dur - x) / (y * Dur - y * x + x * Drr)
-                s2 = TBCM * x * (Drr - y) / (Drr * x + y * Dur - y * x)
-                s3 = s1 + (TBCM - s1) * y / Drr
-                s4 = TBCM - (TBCM - s2) * (Dur - x) / Dur
-                Nc1 = 0.5 * (((2 * y - Drr) ^ 3 + Drr ^ 3) * (s3 - s1) * x / (24 * y ^ 2) + ((2 * y - Drr) ^ 2 - Drr ^ 2) * (x * (s1 + Drr * (s3 - s1) / (2 * y)) + (s3 - s1) * ((2 * y * Dur + x * Drr) / (2 * y) - x)) / (8 * y) + (2 * y - Drr + Drr) * (s1 + Drr * (s3 - s1) / (2 * y)) * ((2 * y * Dur + x * Drr) / (2 * y) - x) / 2)
-                Nc2 = Dur / 2 * ((Drr ^ 2 - (2 * y - Drr) ^ 2) * (TBCM - s3 + s2) / (8 * (Drr - y)) + (Drr - (2 * y - Drr)) * (s3 + (Drr / 2 - y) * (TBCM - s3 + s2) / (Drr - y)) / 2)
-                Mxc1 = Drr / 2 * (((Dur - 2 * x) ^ 2 - Dur ^ 2) * (TBCM - (Dur / 2 * (TBCM - s4) - s1 * (Dur / 2 - x)) / (Dur - x)) - ((Dur - 2 * x) ^ 3 + Dur ^ 3) * ((s1 + TBCM - s4) / (Dur - x)) / 24)
-                Mxc2 = 0.5 / x ^ 2 * ((Dur ^ 4 - (Dur - 2 * x) ^ 4) * y * (s4 - s2) / 64 - (Dur ^ 3 - (Dur - 2 * x) ^ 3) * (y * (x * s4 - (s4 - s2) * (x - Dur / 2)) + (s4 - s2) * (2 * x * Drr + y * Dur - 2 * y * x) / 2) / 24 + (Dur ^ 2 - (Dur - 2 * x) ^ 2) * (x * s4 - (s4 - s2) * (x - Dur / 2)) * (2 * x * Drr + y * Dur - 2 * y * x) / 16)
-                Myc1 = 0.5 * (((2 * y - Drr) ^ 4 - Drr ^ 4) * (s3 - s1) * x / (64 * y ^ 2) + ((2 * y - Drr) ^ 3 + Drr ^ 3) * (x / y * (s1 + Drr * (s3 - s1) / (2 * y)) + (s3 - s1) * ((2 * y * Dur + x * Drr) / (2 * y) - x) / y) / 24 + ((2 * y - Drr) ^ 2 - Drr ^ 2) * (s1 + Drr * (s3 - s1) / (2 * y)) * ((2 * y * Dur + x * Drr) / (2 * y) - x) / 8)
-                Myc2 = Dur / 2 * ((Drr ^ 3 - (2 * y - Drr) ^ 3) * (TBCM - s3 + s2) / (24 * (Drr - y)) + (Drr ^ 2 - (2 * y - Drr) ^ 2) * (s3 + (Drr / 2 - y) * (TBCM - s3 + s2) / (Drr - y)) / 8)
+                s1 = TBCM * y * (PlateHeight - x) / (y * PlateHeight - y * x + x * PlateWidth)
+                s2 = TBCM * x * (PlateWidth - y) / (PlateWidth * x + y * PlateHeight - y * x)
+                s3 = s1 + (TBCM - s1) * y / PlateWidth
+                s4 = TBCM - (TBCM - s2) * (PlateHeight - x) / PlateHeight
+                Nc1 = 0.5 * (((2 * y - PlateWidth) ^ 3 + PlateWidth ^ 3) * (s3 - s1) * x / (24 * y ^ 2) + ((2 * y - PlateWidth) ^ 2 - PlateWidth ^ 2) * (x * (s1 + PlateWidth * (s3 - s1) / (2 * y)) + (s3 - s1) * ((2 * y * PlateHeight + x * PlateWidth) / (2 * y) - x)) / (8 * y) + (2 * y - PlateWidth + PlateWidth) * (s1 + PlateWidth * (s3 - s1) / (2 * y)) * ((2 * y * PlateHeight + x * PlateWidth) / (2 * y) - x) / 2)
+                Nc2 = PlateHeight / 2 * ((PlateWidth ^ 2 - (2 * y - PlateWidth) ^ 2) * (TBCM - s3 + s2) / (8 * (PlateWidth - y)) + (PlateWidth - (2 * y - PlateWidth)) * (s3 + (PlateWidth / 2 - y) * (TBCM - s3 + s2) / (PlateWidth - y)) / 2)
+                Mxc1 = PlateWidth / 2 * (((PlateHeight - 2 * x) ^ 2 - PlateHeight ^ 2) * (TBCM - (PlateHeight / 2 * (TBCM - s4) - s1 * (PlateHeight / 2 - x)) / (PlateHeight - x)) - ((PlateHeight - 2 * x) ^ 3 + PlateHeight ^ 3) * ((s1 + TBCM - s4) / (PlateHeight - x)) / 24)
+                Mxc2 = 0.5 / x ^ 2 * ((PlateHeight ^ 4 - (PlateHeight - 2 * x) ^ 4) * y * (s4 - s2) / 64 - (PlateHeight ^ 3 - (PlateHeight - 2 * x) ^ 3) * (y * (x * s4 - (s4 - s2) * (x - PlateHeight / 2)) + (s4 - s2) * (2 * x * PlateWidth + y * PlateHeight - 2 * y * x) / 2) / 24 + (PlateHeight ^ 2 - (PlateHeight - 2 * x) ^ 2) * (x * s4 - (s4 - s2) * (x - PlateHeight / 2)) * (2 * x * PlateWidth + y * PlateHeight - 2 * y * x) / 16)
+                Myc1 = 0.5 * (((2 * y - PlateWidth) ^ 4 - PlateWidth ^ 4) * (s3 - s1) * x / (64 * y ^ 2) + ((2 * y - PlateWidth) ^ 3 + PlateWidth ^ 3) * (x / y * (s1 + PlateWidth * (s3 - s1) / (2 * y)) + (s3 - s1) * ((2 * y * PlateHeight + x * PlateWidth) / (2 * y) - x) / y) / 24 + ((2 * y - PlateWidth) ^ 2 - PlateWidth ^ 2) * (s1 + PlateWidth * (s3 - s1) / (2 * y)) * ((2 * y * PlateHeight + x * PlateWidth) / (2 * y) - x) / 8)
+                Myc2 = PlateHeight / 2 * ((PlateWidth ^ 3 - (2 * y - PlateWidth) ^ 3) * (TBCM - s3 + s2) / (24 * (PlateWidth - y)) + (PlateWidth ^ 2 - (2 * y - PlateWidth) ^ 2) * (s3 + (PlateWidth / 2 - y) * (TBCM - s3 + s2) / (PlateWidth - y)) / 8)
                 Ntot = Nc1 + Nc2 + P1
                 TBCT = Mx + (Mxc1 + Mxc2 + M1c)
                 TBCC = My - (Myc1 + Myc2 + M2c)
@@ -256,17 +256,17 @@ Public Class frmnew
 
         ' Case 2: y runs only below x, so the line crosses the width between two different
         ' positions.
-        For x As Double = 0.1 To (Drr - 0.1) Step (Drr / 100)
-            For y As Double = 0.1 To (x - 0.1) Step (Drr / 100)
+        For x As Double = 0.1 To (PlateWidth - 0.1) Step (PlateWidth / 100)
+            For y As Double = 0.1 To (x - 0.1) Step (PlateWidth / 100)
                 TLCT = 0
                 TLCC = 0
                 MxL = 0
                 MyL = 0
-                ybar = Dur * (Drr - y)
-                xbar = Math.Abs((x - y) * By(1) - Dur * BX(1) + y * Dur + Dur / 2 * (x - y - Drr))
+                ybar = PlateHeight * (PlateWidth - y)
+                xbar = Math.Abs((x - y) * By(1) - PlateHeight * BX(1) + y * PlateHeight + PlateHeight / 2 * (x - y - PlateWidth))
                 TLCM = CurrentArea
                 Pb = ts * C * TLCM * (xbar / ybar)
-                If Dur * BX(1) / (x - y) - Dur * (x - y - Drr) / (2 * (x - y)) - y * Dur / (x - y) < By(1) And Pb > C * sbT Then
+                If PlateHeight * BX(1) / (x - y) - PlateHeight * (x - y - PlateWidth) / (2 * (x - y)) - y * PlateHeight / (x - y) < By(1) And Pb > C * sbT Then
                     Pb = sbT * C
                     TLCM = (ybar / xbar) * Pb / (ts * C)
                 End If
@@ -275,10 +275,10 @@ Public Class frmnew
                 M1c = 0
                 M2c = 0
                 For n As Integer = 1 To (nB)
-                    If Not (BX(n) > (x - y) * By(n) / Dur + (x + y - Drr) / 2) Then
-                        a = (x - y) * By(1) / Dur + (x + y - Drr) / 2 - BX(1)
+                    If Not (BX(n) > (x - y) * By(n) / PlateHeight + (x + y - PlateWidth) / 2) Then
+                        a = (x - y) * By(1) / PlateHeight + (x + y - PlateWidth) / 2 - BX(1)
                         If Not a = 0 Then
-                            MSbc = Pb * ((x - y) * By(n) / Dur + (x + y - Drr) / 2 - BX(n)) / a
+                            MSbc = Pb * ((x - y) * By(n) / PlateHeight + (x + y - PlateWidth) / 2 - BX(n)) / a
                         Else
                             GoTo 10
                         End If
@@ -288,10 +288,10 @@ Public Class frmnew
                     End If
 10:
                 Next n
-                sL = TLCM * (Drr - x) / (Drr - y)
-                NL = Dur * (TLCM + sL) / 8 * (Dur * (x - y) / 6 + 2 * Drr - x - y)
-                MxL = -Dur ^ 2 / 48 * ((TLCM - sL) * (2 * Drr - x - y) + (TLCM + sL) * (x - y))
-                MyL = Dur / 48 * (Dur * (x - y) / 3 * ((TLCM + sL) * (Drr + x + y) / 2 + ((TLCM - sL) * (2 * Drr - x - y) + (TLCM + sL) * (x - y)) / Dur) + (TLCM + sL) * (2 * Drr - x - y) * (Drr + x + y))
+                sL = TLCM * (PlateWidth - x) / (PlateWidth - y)
+                NL = PlateHeight * (TLCM + sL) / 8 * (PlateHeight * (x - y) / 6 + 2 * PlateWidth - x - y)
+                MxL = -PlateHeight ^ 2 / 48 * ((TLCM - sL) * (2 * PlateWidth - x - y) + (TLCM + sL) * (x - y))
+                MyL = PlateHeight / 48 * (PlateHeight * (x - y) / 3 * ((TLCM + sL) * (PlateWidth + x + y) / 2 + ((TLCM - sL) * (2 * PlateWidth - x - y) + (TLCM + sL) * (x - y)) / PlateHeight) + (TLCM + sL) * (2 * PlateWidth - x - y) * (PlateWidth + x + y))
                 TLCT = Mx + (MxL + M1c)
                 TLCC = My - (MyL + M2c)
                 If Math.Abs(TLCT) < MAX / 10 And Math.Abs(TLCC) < MAX / 10 Then
@@ -313,18 +313,18 @@ Public Class frmnew
             AvgP2 = SumP2 / Cnt2
         End If
 
-        For y As Double = 0.1 To (Dur - 0.1) Step (Dur / 100)
+        For y As Double = 0.1 To (PlateHeight - 0.1) Step (PlateHeight / 100)
             ' Case 3: the same shape on the other axis, with x kept above y.
-            For x As Double = (y + 0.1) To (Dur - 0.1) Step (Dur / 100)
+            For x As Double = (y + 0.1) To (PlateHeight - 0.1) Step (PlateHeight / 100)
                 TRCT = 0
                 TRCC = 0
                 MxR = 0
                 MyR = 0
-                xbar = Drr * (Dur - y)
-                ybar = Math.Abs(Drr * By(1) + (y - x) * BX(1) + Drr * (y + x - Dur) / 2)
+                xbar = PlateWidth * (PlateHeight - y)
+                ybar = Math.Abs(PlateWidth * By(1) + (y - x) * BX(1) + PlateWidth * (y + x - PlateHeight) / 2)
                 TRCM = CurrentArea
                 Pb = ts * C * TRCM * (ybar / xbar)
-                If (x - y) * BX(1) / Drr - (y + x - Dur) / 2 < By(1) And Pb > C * sbT Then
+                If (x - y) * BX(1) / PlateWidth - (y + x - PlateHeight) / 2 < By(1) And Pb > C * sbT Then
                     Pb = sbT * C
                     TRCM = (xbar / ybar) * Pb / (ts * C)
                 End If
@@ -333,10 +333,10 @@ Public Class frmnew
                 M1c = 0
                 M2c = 0
                 For n As Integer = 1 To (nB)
-                    If Not ((x - y) * BX(n) / Drr - (y + x - Dur) / 2 > By(n)) Then
-                        a = By(1) - (x - y) * BX(1) / Drr + (y + x - Dur) / 2
+                    If Not ((x - y) * BX(n) / PlateWidth - (y + x - PlateHeight) / 2 > By(n)) Then
+                        a = By(1) - (x - y) * BX(1) / PlateWidth + (y + x - PlateHeight) / 2
                         If Not a = 0 Then
-                            MSbc = Pb * (By(n) - (x - y) * BX(n) / Drr + (y + x - Dur) / 2) / a
+                            MSbc = Pb * (By(n) - (x - y) * BX(n) / PlateWidth + (y + x - PlateHeight) / 2) / a
                         Else
                             GoTo 15
                         End If
@@ -346,10 +346,10 @@ Public Class frmnew
                     End If
 15:
                 Next n
-                sR = TRCM * (Dur - x) / (Dur - y)
-                NR = Drr / 8 * ((TRCM - sR) * (x - y) / 3 + (TRCM + sR) * (2 * Dur - y - x))
-                MxR = Drr / 48 * ((x - y) / 3 * ((sR - TRCM) * (y + x + Dur) + (TRCM - sR) * (2 * Dur - y - x) + (TRCM + sR) * (x - y)) - (TRCM + sR) * (2 * Dur - y - x) * (y + x + Dur))
-                MyR = (Drr ^ 2) / 48 * ((TRCM - sR) * (2 * Dur - y - x) + (TRCM + sR) * (x - y))
+                sR = TRCM * (PlateHeight - x) / (PlateHeight - y)
+                NR = PlateWidth / 8 * ((TRCM - sR) * (x - y) / 3 + (TRCM + sR) * (2 * PlateHeight - y - x))
+                MxR = PlateWidth / 48 * ((x - y) / 3 * ((sR - TRCM) * (y + x + PlateHeight) + (TRCM - sR) * (2 * PlateHeight - y - x) + (TRCM + sR) * (x - y)) - (TRCM + sR) * (2 * PlateHeight - y - x) * (y + x + PlateHeight))
+                MyR = (PlateWidth ^ 2) / 48 * ((TRCM - sR) * (2 * PlateHeight - y - x) + (TRCM + sR) * (x - y))
                 TRCT = Mx + (MxR + M1c)
                 TRCC = My - (MyR + M2c)
                 If Math.Abs(TRCT) < MAX / 10 And Math.Abs(TRCC) < MAX / 10 Then
@@ -377,14 +377,14 @@ Public Class frmnew
         SumP4 = 0
         ' Case 4: the compressed zone is a corner triangle, and NA is its stress volume
         ' x*y*TACM/6.
-        For y As Double = 0.1 To (Drr - 0.1) Step (Drr / 100)
-            For x As Double = 0.1 To (Dur - 0.1) Step (Dur / 100)
+        For y As Double = 0.1 To (PlateWidth - 0.1) Step (PlateWidth / 100)
+            For x As Double = 0.1 To (PlateHeight - 0.1) Step (PlateHeight / 100)
                 TACT = 0
                 TACC = 0
                 MxA = 0
                 MyA = 0
                 ybar = y * x
-                xbar = Math.Abs(y * By(1) - x * BX(1) + y * Dur / 2 + x * Drr / 2 - y * x)
+                xbar = Math.Abs(y * By(1) - x * BX(1) + y * PlateHeight / 2 + x * PlateWidth / 2 - y * x)
                 TACM = CurrentArea
                 Pb = ts * C * TACM * (xbar / ybar)
                 ' The bolt limit applies here without the side test used in the other cases.
@@ -397,10 +397,10 @@ Public Class frmnew
                 M1c = 0
                 M2c = 0
                 For n As Integer = 1 To (nB)
-                    If Not (BX(n) > y * By(n) / x + y * Dur / (2 * x) + Drr / 2 - y) Then
-                        a = y * By(1) / x + y * Dur / (2 * x) + Drr / 2 - y - BX(1)
+                    If Not (BX(n) > y * By(n) / x + y * PlateHeight / (2 * x) + PlateWidth / 2 - y) Then
+                        a = y * By(1) / x + y * PlateHeight / (2 * x) + PlateWidth / 2 - y - BX(1)
                         If Not a = 0 Then
-                            MSbc = Pb * (y * By(n) / x + y * Dur / (2 * x) + Drr / 2 - y - BX(n)) / a
+                            MSbc = Pb * (y * By(n) / x + y * PlateHeight / (2 * x) + PlateWidth / 2 - y - BX(n)) / a
                         Else
                             GoTo 20
                         End If
@@ -411,8 +411,8 @@ Public Class frmnew
 20:
                 Next n
                 NA = y * x * TACM / 6
-                MxA = (y * TACM * ((2 * x - Dur) ^ 4 - Dur ^ 4) / (64 * x ^ 2) - y * TACM * (2 * x - Dur) * ((2 * x - Dur) ^ 3 + Dur ^ 3) / (24 * x ^ 2) + y * TACM * (x - Dur / 2) ^ 2 * ((2 * x - Dur) ^ 2 - Dur ^ 2) / (8 * x ^ 2)) / 2
-                MyA = (TACM * x * (Drr ^ 4 - (Drr - 2 * y) ^ 4) / (64 * y ^ 2) + TACM * x * (2 * y - Drr) * (Drr ^ 3 - (Drr - 2 * y) ^ 3) / (24 * y ^ 2) + TACM * x * (y - Drr / 2) ^ 2 * (Drr ^ 2 - (Drr - 2 * y) ^ 2) / (8 * y ^ 2)) / 2
+                MxA = (y * TACM * ((2 * x - PlateHeight) ^ 4 - PlateHeight ^ 4) / (64 * x ^ 2) - y * TACM * (2 * x - PlateHeight) * ((2 * x - PlateHeight) ^ 3 + PlateHeight ^ 3) / (24 * x ^ 2) + y * TACM * (x - PlateHeight / 2) ^ 2 * ((2 * x - PlateHeight) ^ 2 - PlateHeight ^ 2) / (8 * x ^ 2)) / 2
+                MyA = (TACM * x * (PlateWidth ^ 4 - (PlateWidth - 2 * y) ^ 4) / (64 * y ^ 2) + TACM * x * (2 * y - PlateWidth) * (PlateWidth ^ 3 - (PlateWidth - 2 * y) ^ 3) / (24 * y ^ 2) + TACM * x * (y - PlateWidth / 2) ^ 2 * (PlateWidth ^ 2 - (PlateWidth - 2 * y) ^ 2) / (8 * y ^ 2)) / 2
                 TACT = Mx + (MxA + M1c)
                 TACC = My - (MyA + M2c)
                 If Math.Abs(TACT) < MAX / 10 And Math.Abs(TACC) < MAX / 10 Then
@@ -439,16 +439,16 @@ Public Class frmnew
         SumP5 = 0
         ' Case 5: no concrete. Every bolt force is scaled from bolt 1 at full capacity sbT*C, and
         ' the line may lie up to twice the plate size away.
-        For y As Double = 1 To (2 * Drr) Step (Drr / 100)
-            For x As Double = 1 To (2 * Dur) Step (Dur / 100)
+        For y As Double = 1 To (2 * PlateWidth) Step (PlateWidth / 100)
+            For x As Double = 1 To (2 * PlateHeight) Step (PlateHeight / 100)
                 M1p = sbT * C
                 Mx2 = 0
                 M2r = 0
                 M3r = 0
                 M1r = 0
                 For n As Integer = 1 To (nB)
-                    a = y * By(1) / x + (y * Dur + x * Drr) / (2 * x) + y - BX(1)
-                    Mx2 = M1p * (y * By(n) / x + (y * Dur + x * Drr) / (2 * x) + y - BX(n)) / a
+                    a = y * By(1) / x + (y * PlateHeight + x * PlateWidth) / (2 * x) + y - BX(1)
+                    Mx2 = M1p * (y * By(n) / x + (y * PlateHeight + x * PlateWidth) / (2 * x) + y - BX(n)) / a
                     M2r = M2r - Mx2
                     M3r = M3r - Mx2 * By(n)
                     M1r = M1r - Mx2 * BX(n)
@@ -512,7 +512,7 @@ Public Class frmnew
         ' With no bolt-governed case and P above 90% of full-bearing capacity, lblPt shows the
         ' tension capacity of all bolts as a negative force.
         If Not (sc1 = "S") And Not (sc2 = "S") And Not (sc3 = "S") And Not (sc4 = "S") And Not (sc5 = "S") And _
-            (P > 0.9 * Dur * Drr * CurrentArea) Then
+            (P > 0.9 * PlateHeight * PlateWidth * CurrentArea) Then
             lblPt.Text = CInt(-Math.Abs(nB * C * sbT))
         ElseIf Not (sc1 = "S") And Not (sc2 = "S") And Not (sc3 = "S") And Not (sc4 = "S") And Not (sc5 = "S") Then
             MsgBox("ابعاد و مشخصات کف ستون برای بارهای وارده کفایت نمی کند")
