@@ -75,7 +75,7 @@ Public Class frmnew
     ''' to lblPt when bolt tension governs.
     ''' </summary>
     Private Sub btnCalculate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCalculate.Click
-        Dim db, PlateWidth, PlateHeight, Fu, Fc, area, Mx, My, V, CurrentArea, MAX, C, sb2, sbT, tempdim, db2, ts, Rbar, P, yrr, TBFC, i As Double
+        Dim db, PlateWidth, PlateHeight, Fu, Fc, area, Mx, My, V, AllowableBearing, MAX, C, sb2, sbT, tempdim, db2, ts, Rbar, P, yrr, i As Double
         Dim xbar, ybar, Pb, MSbc, P1, M1c, M2c, a As Double
         Dim TBCM, TLCM, TRCM, TACM, TBCT, TBCC, TLCT, TLCC, TRCT, TRCC, TACT, TACC As Double
         Dim s1, s2, s3, s4, Nc1, Nc2, Mxc1, Mxc2, Myc1, Myc2, Ntot As Double
@@ -127,9 +127,9 @@ Public Class frmnew
         ' the plate reaches the cap; equal areas with Fc=250 give 75. Only the uncapped branch is
         ' truncated.
         If 0.3 * (area / (PlateWidth * PlateHeight)) ^ 0.5 < 0.6 Then
-            CurrentArea = Int(0.3 * (area / (PlateWidth * PlateHeight)) ^ 0.5 * Fc)
+            AllowableBearing = Int(0.3 * (area / (PlateWidth * PlateHeight)) ^ 0.5 * Fc)
         Else
-            CurrentArea = 0.6 * Fc
+            AllowableBearing = 0.6 * Fc
         End If
         ' MAX, the larger moment's size, scales the equilibrium tolerance: MAX/10 in cases 1-4 and
         ' MAX/15 for bolts alone.
@@ -162,12 +162,11 @@ Public Class frmnew
             MsgBox("برش موجود از ظرفیت برشی بولت ها بیشتر است")
         End If
         sc = ""
-        TBFC = CurrentArea
         ' Whole-plate compression: P is the axial force at which the linear stress peaks at the
         ' allowable bearing. It is reported as concrete-governed when the shifted neutral-axis
         ' distance yrr falls beyond the plate edge.
         Rbar = (PlateHeight / PlateWidth) ^ 2 * (My / Mx)
-        P = PlateWidth * PlateHeight * (TBFC - 6 * Math.Abs(Mx) / (PlateWidth * (PlateHeight ^ 2)) - 6 * Math.Abs(My) / (PlateHeight * (PlateWidth ^ 2)))
+        P = PlateWidth * PlateHeight * (AllowableBearing - 6 * Math.Abs(Mx) / (PlateWidth * (PlateHeight ^ 2)) - 6 * Math.Abs(My) / (PlateHeight * (PlateWidth ^ 2)))
         yrr = P * PlateHeight ^ 2 / (12 * Mx)
         If (yrr - (Rbar * PlateWidth / 2)) > PlateHeight / 2 Then
             lblPc.Text = CInt(P)
@@ -186,7 +185,7 @@ Public Class frmnew
                 Ntot = 0
                 ybar = Math.Abs(y * x - y * PlateHeight - x * PlateWidth)
                 xbar = Math.Abs(y * By(1) - x * BX(1) - (y * PlateHeight + PlateWidth * x) / 2 + y * x)
-                TBCM = CurrentArea
+                TBCM = AllowableBearing
                 ' The bolt 1 force follows from the concrete stress through ts. If it exceeds bolt
                 ' capacity and bolt 1 passes the side test, the bolt governs and the concrete peak
                 ' is scaled down to match.
@@ -238,9 +237,9 @@ Public Class frmnew
                     SumO1 = SumO1 + y
                     SumI1 = SumI1 + x
                     SumP1 = SumP1 + Ntot
-                    If TBCM = CurrentArea And Pb < C * sbT Then
+                    If TBCM = AllowableBearing And Pb < C * sbT Then
                         sc1 = "C"
-                    ElseIf Pb = C * sbT And TBCM < CurrentArea Then
+                    ElseIf Pb = C * sbT And TBCM < AllowableBearing Then
                         sc1 = "S"
                     End If
                 End If
@@ -264,7 +263,7 @@ Public Class frmnew
                 MyL = 0
                 ybar = PlateHeight * (PlateWidth - y)
                 xbar = Math.Abs((x - y) * By(1) - PlateHeight * BX(1) + y * PlateHeight + PlateHeight / 2 * (x - y - PlateWidth))
-                TLCM = CurrentArea
+                TLCM = AllowableBearing
                 Pb = ts * C * TLCM * (xbar / ybar)
                 If PlateHeight * BX(1) / (x - y) - PlateHeight * (x - y - PlateWidth) / (2 * (x - y)) - y * PlateHeight / (x - y) < By(1) And Pb > C * sbT Then
                     Pb = sbT * C
@@ -299,9 +298,9 @@ Public Class frmnew
                     SumO2 = SumO2 + x
                     SumI2 = SumI2 + y
                     SumP2 = SumP2 + NL + P1
-                    If TLCM = CurrentArea And Pb < C * sbT Then
+                    If TLCM = AllowableBearing And Pb < C * sbT Then
                         sc2 = "C"
-                    ElseIf Pb = C * sbT And TLCM < CurrentArea Then
+                    ElseIf Pb = C * sbT And TLCM < AllowableBearing Then
                         sc2 = "S"
                     End If
                 End If
@@ -322,7 +321,7 @@ Public Class frmnew
                 MyR = 0
                 xbar = PlateWidth * (PlateHeight - y)
                 ybar = Math.Abs(PlateWidth * By(1) + (y - x) * BX(1) + PlateWidth * (y + x - PlateHeight) / 2)
-                TRCM = CurrentArea
+                TRCM = AllowableBearing
                 Pb = ts * C * TRCM * (ybar / xbar)
                 If (x - y) * BX(1) / PlateWidth - (y + x - PlateHeight) / 2 < By(1) And Pb > C * sbT Then
                     Pb = sbT * C
@@ -357,9 +356,9 @@ Public Class frmnew
                     SumO3 = SumO3 + y
                     SumI3 = SumI3 + x
                     SumP3 = SumP3 + NR + P1
-                    If TRCM = CurrentArea And Pb < C * sbT Then
+                    If TRCM = AllowableBearing And Pb < C * sbT Then
                         sc3 = "C"
-                    ElseIf Pb = C * sbT And TRCM < CurrentArea Then
+                    ElseIf Pb = C * sbT And TRCM < AllowableBearing Then
                         sc3 = "S"
                     End If
                 End If
@@ -385,7 +384,7 @@ Public Class frmnew
                 MyA = 0
                 ybar = y * x
                 xbar = Math.Abs(y * By(1) - x * BX(1) + y * PlateHeight / 2 + x * PlateWidth / 2 - y * x)
-                TACM = CurrentArea
+                TACM = AllowableBearing
                 Pb = ts * C * TACM * (xbar / ybar)
                 ' The bolt limit applies here without the side test used in the other cases.
                 If Pb > C * sbT Then
@@ -420,9 +419,9 @@ Public Class frmnew
                     SumO4 = SumO4 + y
                     SumI4 = SumI4 + x
                     SumP4 = SumP4 + NA + P1
-                    If TACM = CurrentArea And Pb < C * sbT Then
+                    If TACM = AllowableBearing And Pb < C * sbT Then
                         sc4 = "C"
-                    ElseIf Pb = C * sbT And TACM < CurrentArea Then
+                    ElseIf Pb = C * sbT And TACM < AllowableBearing Then
                         sc4 = "S"
                     End If
                 End If
@@ -512,7 +511,7 @@ Public Class frmnew
         ' With no bolt-governed case and P above 90% of full-bearing capacity, lblPt shows the
         ' tension capacity of all bolts as a negative force.
         If Not (sc1 = "S") And Not (sc2 = "S") And Not (sc3 = "S") And Not (sc4 = "S") And Not (sc5 = "S") And _
-            (P > 0.9 * PlateHeight * PlateWidth * CurrentArea) Then
+            (P > 0.9 * PlateHeight * PlateWidth * AllowableBearing) Then
             lblPt.Text = CInt(-Math.Abs(nB * C * sbT))
         ElseIf Not (sc1 = "S") And Not (sc2 = "S") And Not (sc3 = "S") And Not (sc4 = "S") And Not (sc5 = "S") Then
             MsgBox("ابعاد و مشخصات کف ستون برای بارهای وارده کفایت نمی کند")
