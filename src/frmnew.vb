@@ -75,7 +75,7 @@ Public Class frmnew
     ''' to lblPt when bolt tension governs.
     ''' </summary>
     Private Sub btnCalculate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCalculate.Click
-        Dim db, PlateWidth, PlateHeight, Fu, Fc, area, Mx, My, V, AllowableBearing, MAX, C, sb2, sbT, tempdim, db2, ts, Rbar, P, yrr, i As Double
+        Dim db, PlateWidth, PlateHeight, Fu, Fc, area, Mx, My, V, AllowableBearing, MAX, C, sb2, sbT, tempdim, Ec, ModularRatio, Rbar, P, yrr, i As Double
         Dim xbar, ybar, Pb, MSbc, P1, M1c, M2c, a As Double
         Dim TBCM, TLCM, TRCM, TACM, TBCT, TBCC, TLCT, TLCC, TRCT, TRCC, TACT, TACC As Double
         Dim s1, s2, s3, s4, Nc1, Nc2, Mxc1, Mxc2, Myc1, Myc2, Ntot As Double
@@ -118,10 +118,10 @@ Public Class frmnew
             MsgBox("حداقل یک بولت ثبت کنید")
             Exit Sub
         End If
-        ' ts is the truncated ratio 210000/db2 and turns concrete stress into bolt stress in Pb.
-        ' Fc=250 gives db2=25000 and ts=8.
-        db2 = 5000 * (Fc / 10) ^ 0.5
-        ts = Int(210000 / db2)
+        ' ModularRatio is the truncated ratio of steel's modulus 210000 to concrete's modulus Ec, and
+        ' turns concrete stress into bolt stress in Pb. Fc=250 gives Ec=25000 and ModularRatio=8.
+        Ec = 5000 * (Fc / 10) ^ 0.5
+        ModularRatio = Int(210000 / Ec)
         area = txtArea.Text
         ' Allowable bearing is 0.3*sqrt(area/plate area)*Fc, capped at 0.6*Fc. An area four times
         ' the plate reaches the cap; equal areas with Fc=250 give 75. Only the uncapped branch is
@@ -186,13 +186,13 @@ Public Class frmnew
                 ybar = Math.Abs(y * x - y * PlateHeight - x * PlateWidth)
                 xbar = Math.Abs(y * By(1) - x * BX(1) - (y * PlateHeight + PlateWidth * x) / 2 + y * x)
                 TBCM = AllowableBearing
-                ' The bolt 1 force follows from the concrete stress through ts. If it exceeds bolt
-                ' capacity and bolt 1 passes the side test, the bolt governs and the concrete peak
-                ' is scaled down to match.
-                Pb = ts * C * TBCM * (xbar / ybar)
+                ' The bolt 1 force follows from the concrete stress through ModularRatio. If it
+                ' exceeds bolt capacity and bolt 1 passes the side test, the bolt governs and the
+                ' concrete peak is scaled down to match.
+                Pb = ModularRatio * C * TBCM * (xbar / ybar)
                 If ((x / y) * BX(1) - x + (PlateWidth * x + y * PlateHeight) / (2 * y)) < By(1) And Pb > C * sbT Then
                     Pb = sbT * C
-                    TBCM = (ybar / xbar) * Pb / (ts * C)
+                    TBCM = (ybar / xbar) * Pb / (ModularRatio * C)
                 End If
                 MSbc = 0
                 P1 = 0
@@ -264,10 +264,10 @@ Public Class frmnew
                 ybar = PlateHeight * (PlateWidth - y)
                 xbar = Math.Abs((x - y) * By(1) - PlateHeight * BX(1) + y * PlateHeight + PlateHeight / 2 * (x - y - PlateWidth))
                 TLCM = AllowableBearing
-                Pb = ts * C * TLCM * (xbar / ybar)
+                Pb = ModularRatio * C * TLCM * (xbar / ybar)
                 If PlateHeight * BX(1) / (x - y) - PlateHeight * (x - y - PlateWidth) / (2 * (x - y)) - y * PlateHeight / (x - y) < By(1) And Pb > C * sbT Then
                     Pb = sbT * C
-                    TLCM = (ybar / xbar) * Pb / (ts * C)
+                    TLCM = (ybar / xbar) * Pb / (ModularRatio * C)
                 End If
                 MSbc = 0
                 P1 = 0
@@ -322,10 +322,10 @@ Public Class frmnew
                 xbar = PlateWidth * (PlateHeight - y)
                 ybar = Math.Abs(PlateWidth * By(1) + (y - x) * BX(1) + PlateWidth * (y + x - PlateHeight) / 2)
                 TRCM = AllowableBearing
-                Pb = ts * C * TRCM * (ybar / xbar)
+                Pb = ModularRatio * C * TRCM * (ybar / xbar)
                 If (x - y) * BX(1) / PlateWidth - (y + x - PlateHeight) / 2 < By(1) And Pb > C * sbT Then
                     Pb = sbT * C
-                    TRCM = (xbar / ybar) * Pb / (ts * C)
+                    TRCM = (xbar / ybar) * Pb / (ModularRatio * C)
                 End If
                 MSbc = 0
                 P1 = 0
@@ -385,11 +385,11 @@ Public Class frmnew
                 ybar = y * x
                 xbar = Math.Abs(y * By(1) - x * BX(1) + y * PlateHeight / 2 + x * PlateWidth / 2 - y * x)
                 TACM = AllowableBearing
-                Pb = ts * C * TACM * (xbar / ybar)
+                Pb = ModularRatio * C * TACM * (xbar / ybar)
                 ' The bolt limit applies here without the side test used in the other cases.
                 If Pb > C * sbT Then
                     Pb = sbT * C
-                    TACM = (ybar / xbar) * Pb / (ts * C)
+                    TACM = (ybar / xbar) * Pb / (ModularRatio * C)
                 End If
                 MSbc = 0
                 P1 = 0
