@@ -75,7 +75,7 @@ Public Class frmnew
     ''' to lblPt when bolt tension governs.
     ''' </summary>
     Private Sub btnCalculate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCalculate.Click
-        Dim db, PlateWidth, PlateHeight, Fu, Fc, area, Mx, My, V, AllowableBearing, MAX, C, sb2, sbT, tempdim, Ec, ModularRatio, Rbar, P, yrr, i As Double
+        Dim db, PlateWidth, PlateHeight, Fu, Fc, area, Mx, My, V, AllowableBearing, MAX, BoltArea, sb2, sbT, tempdim, Ec, ModularRatio, Rbar, P, yrr, i As Double
         Dim xbar, ybar, Pb, MSbc, P1, M1c, M2c, a As Double
         Dim TBCM, TLCM, TRCM, TACM, TBCT, TBCC, TLCT, TLCC, TRCT, TRCC, TACT, TACC As Double
         Dim s1, s2, s3, s4, Nc1, Nc2, Mxc1, Mxc2, Myc1, Myc2, Ntot As Double
@@ -138,10 +138,10 @@ Public Class frmnew
         Else
             MAX = Math.Abs(My)
         End If
-        C = (db ^ 2 / 4) * Math.PI
+        BoltArea = (db ^ 2 / 4) * Math.PI
         ' All bolts share the shear equally. Allowable tension drops by 1.4 times that shear
         ' stress and never exceeds 0.33*Fu; Fu=4000 with no shear gives 1720, capped to 1320.
-        sb2 = V / (nB * C)
+        sb2 = V / (nB * BoltArea)
         sbT = 0.43 * Fu - 1.4 * sb2
         If sbT > 0.33 * Fu Then
             sbT = 0.33 * Fu
@@ -189,10 +189,10 @@ Public Class frmnew
                 ' The bolt 1 force follows from the concrete stress through ModularRatio. If it
                 ' exceeds bolt capacity and bolt 1 passes the side test, the bolt governs and the
                 ' concrete peak is scaled down to match.
-                Pb = ModularRatio * C * TBCM * (xbar / ybar)
-                If ((x / y) * BX(1) - x + (PlateWidth * x + y * PlateHeight) / (2 * y)) < By(1) And Pb > C * sbT Then
-                    Pb = sbT * C
-                    TBCM = (ybar / xbar) * Pb / (ModularRatio * C)
+                Pb = ModularRatio * BoltArea * TBCM * (xbar / ybar)
+                If ((x / y) * BX(1) - x + (PlateWidth * x + y * PlateHeight) / (2 * y)) < By(1) And Pb > BoltArea * sbT Then
+                    Pb = sbT * BoltArea
+                    TBCM = (ybar / xbar) * Pb / (ModularRatio * BoltArea)
                 End If
                 MSbc = 0
                 P1 = 0
@@ -237,9 +237,9 @@ Public Class frmnew
                     SumO1 = SumO1 + y
                     SumI1 = SumI1 + x
                     SumP1 = SumP1 + Ntot
-                    If TBCM = AllowableBearing And Pb < C * sbT Then
+                    If TBCM = AllowableBearing And Pb < BoltArea * sbT Then
                         sc1 = "C"
-                    ElseIf Pb = C * sbT And TBCM < AllowableBearing Then
+                    ElseIf Pb = BoltArea * sbT And TBCM < AllowableBearing Then
                         sc1 = "S"
                     End If
                 End If
@@ -264,10 +264,10 @@ Public Class frmnew
                 ybar = PlateHeight * (PlateWidth - y)
                 xbar = Math.Abs((x - y) * By(1) - PlateHeight * BX(1) + y * PlateHeight + PlateHeight / 2 * (x - y - PlateWidth))
                 TLCM = AllowableBearing
-                Pb = ModularRatio * C * TLCM * (xbar / ybar)
-                If PlateHeight * BX(1) / (x - y) - PlateHeight * (x - y - PlateWidth) / (2 * (x - y)) - y * PlateHeight / (x - y) < By(1) And Pb > C * sbT Then
-                    Pb = sbT * C
-                    TLCM = (ybar / xbar) * Pb / (ModularRatio * C)
+                Pb = ModularRatio * BoltArea * TLCM * (xbar / ybar)
+                If PlateHeight * BX(1) / (x - y) - PlateHeight * (x - y - PlateWidth) / (2 * (x - y)) - y * PlateHeight / (x - y) < By(1) And Pb > BoltArea * sbT Then
+                    Pb = sbT * BoltArea
+                    TLCM = (ybar / xbar) * Pb / (ModularRatio * BoltArea)
                 End If
                 MSbc = 0
                 P1 = 0
@@ -298,9 +298,9 @@ Public Class frmnew
                     SumO2 = SumO2 + x
                     SumI2 = SumI2 + y
                     SumP2 = SumP2 + NL + P1
-                    If TLCM = AllowableBearing And Pb < C * sbT Then
+                    If TLCM = AllowableBearing And Pb < BoltArea * sbT Then
                         sc2 = "C"
-                    ElseIf Pb = C * sbT And TLCM < AllowableBearing Then
+                    ElseIf Pb = BoltArea * sbT And TLCM < AllowableBearing Then
                         sc2 = "S"
                     End If
                 End If
@@ -322,10 +322,10 @@ Public Class frmnew
                 xbar = PlateWidth * (PlateHeight - y)
                 ybar = Math.Abs(PlateWidth * By(1) + (y - x) * BX(1) + PlateWidth * (y + x - PlateHeight) / 2)
                 TRCM = AllowableBearing
-                Pb = ModularRatio * C * TRCM * (ybar / xbar)
-                If (x - y) * BX(1) / PlateWidth - (y + x - PlateHeight) / 2 < By(1) And Pb > C * sbT Then
-                    Pb = sbT * C
-                    TRCM = (xbar / ybar) * Pb / (ModularRatio * C)
+                Pb = ModularRatio * BoltArea * TRCM * (ybar / xbar)
+                If (x - y) * BX(1) / PlateWidth - (y + x - PlateHeight) / 2 < By(1) And Pb > BoltArea * sbT Then
+                    Pb = sbT * BoltArea
+                    TRCM = (xbar / ybar) * Pb / (ModularRatio * BoltArea)
                 End If
                 MSbc = 0
                 P1 = 0
@@ -356,9 +356,9 @@ Public Class frmnew
                     SumO3 = SumO3 + y
                     SumI3 = SumI3 + x
                     SumP3 = SumP3 + NR + P1
-                    If TRCM = AllowableBearing And Pb < C * sbT Then
+                    If TRCM = AllowableBearing And Pb < BoltArea * sbT Then
                         sc3 = "C"
-                    ElseIf Pb = C * sbT And TRCM < AllowableBearing Then
+                    ElseIf Pb = BoltArea * sbT And TRCM < AllowableBearing Then
                         sc3 = "S"
                     End If
                 End If
@@ -385,11 +385,11 @@ Public Class frmnew
                 ybar = y * x
                 xbar = Math.Abs(y * By(1) - x * BX(1) + y * PlateHeight / 2 + x * PlateWidth / 2 - y * x)
                 TACM = AllowableBearing
-                Pb = ModularRatio * C * TACM * (xbar / ybar)
+                Pb = ModularRatio * BoltArea * TACM * (xbar / ybar)
                 ' The bolt limit applies here without the side test used in the other cases.
-                If Pb > C * sbT Then
-                    Pb = sbT * C
-                    TACM = (ybar / xbar) * Pb / (ModularRatio * C)
+                If Pb > BoltArea * sbT Then
+                    Pb = sbT * BoltArea
+                    TACM = (ybar / xbar) * Pb / (ModularRatio * BoltArea)
                 End If
                 MSbc = 0
                 P1 = 0
@@ -419,9 +419,9 @@ Public Class frmnew
                     SumO4 = SumO4 + y
                     SumI4 = SumI4 + x
                     SumP4 = SumP4 + NA + P1
-                    If TACM = AllowableBearing And Pb < C * sbT Then
+                    If TACM = AllowableBearing And Pb < BoltArea * sbT Then
                         sc4 = "C"
-                    ElseIf Pb = C * sbT And TACM < AllowableBearing Then
+                    ElseIf Pb = BoltArea * sbT And TACM < AllowableBearing Then
                         sc4 = "S"
                     End If
                 End If
@@ -436,11 +436,11 @@ Public Class frmnew
         SumO5 = 0
         SumI5 = 0
         SumP5 = 0
-        ' Case 5: no concrete. Every bolt force is scaled from bolt 1 at full capacity sbT*C, and
-        ' the line may lie up to twice the plate size away.
+        ' Case 5: no concrete. Every bolt force is scaled from bolt 1 at full capacity
+        ' sbT*BoltArea, and the line may lie up to twice the plate size away.
         For y As Double = 1 To (2 * PlateWidth) Step (PlateWidth / 100)
             For x As Double = 1 To (2 * PlateHeight) Step (PlateHeight / 100)
-                M1p = sbT * C
+                M1p = sbT * BoltArea
                 Mx2 = 0
                 M2r = 0
                 M3r = 0
@@ -512,7 +512,7 @@ Public Class frmnew
         ' tension capacity of all bolts as a negative force.
         If Not (sc1 = "S") And Not (sc2 = "S") And Not (sc3 = "S") And Not (sc4 = "S") And Not (sc5 = "S") And _
             (P > 0.9 * PlateHeight * PlateWidth * AllowableBearing) Then
-            lblPt.Text = CInt(-Math.Abs(nB * C * sbT))
+            lblPt.Text = CInt(-Math.Abs(nB * BoltArea * sbT))
         ElseIf Not (sc1 = "S") And Not (sc2 = "S") And Not (sc3 = "S") And Not (sc4 = "S") And Not (sc5 = "S") Then
             MsgBox("ابعاد و مشخصات کف ستون برای بارهای وارده کفایت نمی کند")
         Else
