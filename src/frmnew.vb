@@ -9,7 +9,7 @@ Public Class frmnew
             Dim a As Integer
             ' The sum exists only so that CDbl throws on a non-numeric Db, X or Y, which fires the
             ' Catch before either list changes.
-            a = CInt((CDbl(txtDb.Text) + CDbl(txtX.Text) + CDbl(txtY.Text)))
+            a = CDbl(txtDb.Text) + CDbl(txtX.Text) + CDbl(txtY.Text)
             ' lstX and lstY are filled together so index i in each is the same bolt. nB must equal
             ' their item count, because btnCalculate sizes BX and By from it and reads items 0 to
             ' nB-1.
@@ -515,8 +515,6 @@ Public Class frmnew
             lblPt.Text = CInt(-Math.Abs(nB * BoltArea * sbT))
         ElseIf Not (sc1 = "S") And Not (sc2 = "S") And Not (sc3 = "S") And Not (sc4 = "S") And Not (sc5 = "S") Then
             MsgBox("ابعاد و مشخصات کف ستون برای بارهای وارده کفایت نمی کند")
-        Else
-
         End If
     End Sub
 
